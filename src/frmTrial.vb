@@ -18,6 +18,10 @@ Public Class frmTrial
     Private Sub frmTrial_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If over_ Then End
         frmInOutScan.Enabled = True
+        ' Mono's main form, disabled while it loads, keeps its window closed to the mouse when it is
+        ' enabled again, so that window is opened here too. Other runtimes have no XplatUI.
+        Dim xplatui As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        If xplatui IsNot Nothing Then xplatui.GetMethod("EnableWindow", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {frmInOutScan.Handle, True})
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -38,6 +38,18 @@ Public Class BadgeSetupTests
     End Sub
 
     <Fact>
+    Public Sub RegisterOpensAboveSetupAndGivesTopMostBackOnClosing()
+        AddBadge("1001")
+        frmBadgeSetup.TopMost = True
+        frmBadgeSetup.Show()
+        frmBadgeSetup.Button3.PerformClick()
+        Assert.False(frmBadgeSetup.TopMost)
+        Assert.Equal(1, frmBadges.dgv.RowCount)
+        frmBadges.Button1.PerformClick()
+        Assert.True(frmBadgeSetup.TopMost)
+    End Sub
+
+    <Fact>
     Public Sub EmptyOrDuplicateBadgeAndBadTimeAreRefused()
         AddBadge("1001")
         frmBadgeSetup.Show()
