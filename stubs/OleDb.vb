@@ -19,14 +19,12 @@ Public Class OleDbConnection
     End Sub
 
     Public Sub Open()
-        If Not IO.File.Exists(file) Then
-            Dim schema As String = IO.File.ReadAllText(IO.Path.ChangeExtension(file, ".sql"))
-            Connection.Open()
-            Using create As New SqliteCommand(schema, Connection)
+        Dim missing As Boolean = Not IO.File.Exists(file)
+        Connection.Open()
+        If missing Then
+            Using create As New SqliteCommand(IO.File.ReadAllText(IO.Path.ChangeExtension(file, ".sql")), Connection)
                 create.ExecuteNonQuery()
             End Using
-        Else
-            Connection.Open()
         End If
     End Sub
 
