@@ -185,10 +185,10 @@ Public Class frmInOutScan
 
                 Dim employeepic() As Byte = comm.ExecuteScalar()
                 If Not employeepic Is Nothing Then
-                    Using ms As New MemoryStream(employeepic, 0, employeepic.Length)
-                        ms.Write(employeepic, 0, employeepic.Length)
-                        PictureBox1.Image = Image.FromStream(ms, True)
-                    End Using
+                    ' The image reads from its stream for as long as it lives, so the stream is not disposed here.
+                    Dim ms As New MemoryStream(employeepic, 0, employeepic.Length)
+                    ms.Write(employeepic, 0, employeepic.Length)
+                    PictureBox1.Image = Image.FromStream(ms, True)
                 End If
                 conn.Close()
             End Using

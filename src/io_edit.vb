@@ -86,9 +86,9 @@ Public Class io_edit
         Try
             Dim timeIN As String = ""
             Dim timeOUT As String = ""
-            ' Eight characters with exactly two colons leave six characters. For example,
-            ' "08:30:15" becomes "083015".
-            If Len(Me.TextBox3.Text) = 8 And InStr(Me.TextBox3.Text, ":") > 0 Then
+            ' Only a real time of day as hh:mm:ss is taken, and its six digits are stored. For
+            ' example, "08:30:15" becomes "083015".
+            If Len(Me.TextBox3.Text) = 8 And Me.TextBox3.Text Like "##:##:##" And IsDate(Me.TextBox3.Text) Then
                 timeIN = Trim(Replace(Me.TextBox3.Text, ":", ""))
                 If Not Len(timeIN) = 6 Then
                     MessageBox.Show("Invalid time format" & vbNewLine & "Valid format is hh:mm:ss", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -102,7 +102,7 @@ Public Class io_edit
             End If
             ' TextBox4.Enabled decides whether a check-out is validated and saved.
             If Me.TextBox4.Enabled Then
-                If Len(Me.TextBox4.Text) = 8 And InStr(Me.TextBox4.Text, ":") > 0 Then
+                If Len(Me.TextBox4.Text) = 8 And Me.TextBox4.Text Like "##:##:##" And IsDate(Me.TextBox4.Text) Then
                     timeOUT = Trim(Replace(Me.TextBox4.Text, ":", ""))
                     If Not Len(timeOUT) = 6 Then
                         MessageBox.Show("Invalid time format" & vbNewLine & "Valid format is hh:mm:ss", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
