@@ -429,7 +429,7 @@ Public Class frmInOutScan
         End Try
 
     End Sub
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInOutScan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             TextBox1.Focus()
@@ -494,7 +494,7 @@ Public Class frmInOutScan
     Private Sub frmInOutScan_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.LostFocus
         FocusIsLost = True
     End Sub
-    Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanEnabled.Scroll
+    Private Sub ScanEnabled_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScanEnabled.Scroll
         ' The setup and report buttons are available only while scanning is off, and TopMost is
         ' dropped so other forms can show above this one.
         If ScanEnabled.Value = 0 Then
