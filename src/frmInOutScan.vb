@@ -59,9 +59,7 @@ Public Class frmInOutScan
             ' runs.
             badge.Text = TextBox1.Text
             TextBox1.Text = ""
-            Dim hasfind As Boolean
-            hasfind = CurrentBadge()
-            If hasfind = False Then
+            If CurrentBadge() = False Then
                 ' Keeps an inactive-badge message that CurrentBadge already set, instead of
                 ' replacing it with "Unknown Employee".
                 If Not GroupBox2.Text.StartsWith("Badge") Then
@@ -157,15 +155,12 @@ Public Class frmInOutScan
                             Exit While
                         End If
                     End If
-                    Dim result As Boolean
                     ' With no open row, this scan records an entry. With an open row, it closes
                     ' that row using the CurrentRID that EmployeeIsIN set.
                     If EmployeeIsIN() = False Then
-                        result = SaveTransaction(Data0.Text, Data1.Text, Data2.Text, Data3.Text, Data4.Text, EmployeeNumber, "Ulaz")
-                        If result Then CurrentBadge = True
+                        If SaveTransaction(Data0.Text, Data1.Text, Data2.Text, Data3.Text, Data4.Text, EmployeeNumber, "Ulaz") Then CurrentBadge = True
                     Else
-                        result = SaveTransaction(Data0.Text, Data1.Text, Data2.Text, Data3.Text, Data4.Text, EmployeeNumber, "Izlaz")
-                        If result Then CurrentBadge = True
+                        If SaveTransaction(Data0.Text, Data1.Text, Data2.Text, Data3.Text, Data4.Text, EmployeeNumber, "Izlaz") Then CurrentBadge = True
                     End If
                 End While
                 conn.Close()
